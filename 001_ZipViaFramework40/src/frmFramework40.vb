@@ -99,5 +99,13 @@ Public Class frmFramework40
         txtZipFile.Text = utils.BrowseForZipFile()
     End Sub
 
+    Private Sub btnBrowseForSourceFolder_Click(sender As System.Object, e As System.EventArgs) Handles btnBrowseForSourceFolder.Click
+        txtSourceFolder.Text = utils.BrowseForSourceFolder()
+    End Sub
+
+    Private Sub btnBrowseForExtractFolder_Click(sender As System.Object, e As System.EventArgs) Handles btnBrowseForExtractFolder.Click
+        txtExtractFolder.Text = utils.BrowseForExtractFolder()
+    End Sub
+
 
 End Class
