@@ -40,6 +40,9 @@ Public Class Framework40Tests
     <Fact>
     Public Sub ExtractZipFile_WritesSubFolders()
         form.btnCreateZipFile.PerformClick()
+        ' An older, longer file of an entry's name is replaced, not overwritten in part.
+        Directory.CreateDirectory("C:/extract")
+        File.WriteAllText("C:/extract/a.txt", "an older and longer file")
         form.btnExtractZipFile.PerformClick()
 
         Assert.Equal("Extracted zip file: C:/out.zip to folder C:/extract", form.ListBox1.Items(0))
@@ -71,6 +74,8 @@ Public Class Framework40Tests
     Public Sub ArticleSampleListings_RoundTrip()
         Dim zip As New ZipViaFramework40.ZipfileClass
         zip.ArticleSampleCodeListing2("sample.zip", "C:/src", CompressionOption.Normal)
+        Directory.CreateDirectory("back")
+        File.WriteAllText("back/a.txt", "an older and longer file")
         zip.ArticleSampleCodeListing3("sample.zip", "back")
 
         Assert.Equal("first file", File.ReadAllText("back/a.txt"))

@@ -169,7 +169,7 @@ Public Class ZipfileClass
 
                 ' Use a File Stream to pull out the current zip content
                 Using partStream As Stream = part.GetStream(FileMode.Open, FileAccess.Read)
-                    Using extractFile As FileStream = File.OpenWrite(extractFilepath)
+                    Using extractFile As FileStream = File.Create(extractFilepath)
                         ' A VB array bound is the upper index, so this buffer holds 10001 bytes.
                         Dim buffer(10000) As Byte
                         Dim bytesRead As Integer
@@ -302,7 +302,7 @@ Public Class ZipfileClass
 
                 ' Use a File Stream to pull out the current zip content
                 Using partStream As Stream = part.GetStream(FileMode.Open, FileAccess.Read)
-                    Using extractFile As FileStream = File.OpenWrite(extractFilepath)
+                    Using extractFile As FileStream = File.Create(extractFilepath)
                         Dim buffer(10000) As Byte
                         Dim bytesRead As Integer
                         bytesRead = partStream.Read(buffer, 0, buffer.Length)
