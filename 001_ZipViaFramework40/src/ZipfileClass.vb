@@ -18,7 +18,7 @@ Public Class ZipfileClass
     ''' </summary>
     Public Function GetZipDirectory(ZipFullFilename As String) As List(Of String)
 
-        Dim majout As New List(Of String)
+        Dim zipContentList As New List(Of String)
 
         Try
 
@@ -33,7 +33,7 @@ Public Class ZipfileClass
                 Dim part As PackagePart
                 For Each part In package.GetParts()
                     Dim filepath As String = FilenameFromUri(part.Uri)
-                    majout.Add(String.Format(lineFormat, filepath, part.ContentType, part.CompressionOption, part.Uri.ToString))
+                    zipContentList.Add(String.Format(lineFormat, filepath, part.ContentType, part.CompressionOption, part.Uri.ToString))
                 Next
 
             End Using
@@ -43,7 +43,7 @@ Public Class ZipfileClass
             Throw New Exception("ZipViaFramework40: ZipfileClass: GetZipDirectory: Error: " & ex.Message, ex)
         End Try
 
-        Return majout
+        Return zipContentList
     End Function
 
     Public Function ExtractZipToFolder(ZipFullFilename As String, FolderPath As String) As String

@@ -59,9 +59,9 @@ Public Class frmFramework40
             If Not System.IO.Directory.Exists(FolderPath) Then
                 Throw New System.IO.DirectoryNotFoundException("ZipViaFramework40: frmFramework40: CreateZipFile: Error: " & FolderPath)
             End If
-            Dim FileCreatedFullFilename As String = zipfile40.CreateZipFromFolder(ZipFullFilename, FolderPath, Optimization)
+            Dim strResp As String = zipfile40.CreateZipFromFolder(ZipFullFilename, FolderPath, Optimization)
             ListBox1.Items.Clear()
-            ListBox1.Items.Add(FileCreatedFullFilename)
+            ListBox1.Items.Add(strResp)
 
         Catch ex As Exception
             Throw New System.Exception("ZipViaFramework40: frmFramework40: CreateZipFile: Error: " & ex.Message, ex)
@@ -78,9 +78,9 @@ Public Class frmFramework40
                 Throw New System.IO.FileNotFoundException("ZipViaFramework40: frmFramework40: ExtractZipFile: Error: ", ZipFullFilename)
             End If
 
-            Dim filesExtracted As String = zipfile40.ExtractZipToFolder(ZipFullFilename, FolderPath)
+            Dim strResp As String = zipfile40.ExtractZipToFolder(ZipFullFilename, FolderPath)
             ListBox1.Items.Clear()
-            ListBox1.Items.Add(filesExtracted)
+            ListBox1.Items.Add(strResp)
 
         Catch ex As Exception
             Throw New System.Exception("ZipViaFramework40: frmFramework40: ExtractZipFile: Error: " & ex.Message, ex)

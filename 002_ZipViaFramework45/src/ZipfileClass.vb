@@ -6,7 +6,7 @@ Public Class ZipfileClass
     ''' Returns one line per entry in archive order; an archive with no entries gives an empty list.
     ''' </summary>
     Public Function GetZipDirectory(ZipFullFilename As String) As List(Of String)
-        Dim zipdirectoryists As New List(Of String)
+        Dim zipContentList As New List(Of String)
         Try
             Dim dirListFormat As String = "Name: {0}, Size: {1}, Original Size: {2}, Last Updated: {3}, FullName: {4}"
             Using myZipfile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(ZipFullFilename)
@@ -20,13 +20,13 @@ Public Class ZipfileClass
                                        onezipfileentry.Length,
                                        onezipfileentry.LastWriteTime,
                                        onezipfileentry.FullName)
-                    zipdirectoryists.Add(line)
+                    zipContentList.Add(line)
                 Next
             End Using
         Catch ex As Exception
             Throw New System.Exception("ZipViaFramework45: ZipfileClass: GetZipDirectory: Error: " & ex.Message, ex)
         End Try
-        Return zipdirectoryists
+        Return zipContentList
     End Function
     Public Function ExtractZipToFolder(ZipFullFilename As String, FolderPath As String) As String
         Try

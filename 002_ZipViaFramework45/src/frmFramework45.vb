@@ -24,13 +24,13 @@ Public Class frmFramework45
                 Throw New FileNotFoundException("ZipViaFramework45: frmFramework45: ShowContents: Error: ", ZipFullFilename)
             End If
 
-            Dim filesInDirectory As List(Of String) = zipfile45.GetZipDirectory(ZipFullFilename)
+            Dim zipContentList As List(Of String) = zipfile45.GetZipDirectory(ZipFullFilename)
             ' The list is cleared only after the archive has been read, so a failed read leaves
             ' the previous results showing.
             Me.ListBox1.Items.Clear()
 
-            For Each sFullFilename As String In filesInDirectory
-                Me.ListBox1.Items.Add(sFullFilename)
+            For Each ZipEntry As String In zipContentList
+                Me.ListBox1.Items.Add(ZipEntry)
             Next
         Catch ex As Exception
             ' The original exception is kept as InnerException, and this method's prefix is added
@@ -99,11 +99,11 @@ Public Class frmFramework45
                 mycompressionlevel = CompressionLevel.NoCompression
             End If
 
-            Dim sFullFilename As String = zipfile45.CreateZipFromFolder(ZipFullFilename, FolderPath, mycompressionlevel)
+            Dim strResp As String = zipfile45.CreateZipFromFolder(ZipFullFilename, FolderPath, mycompressionlevel)
 
             ' As in ShowContents, the list is replaced only after the archive has been created.
             Me.ListBox1.Items.Clear()
-            Me.ListBox1.Items.Add(sFullFilename)
+            Me.ListBox1.Items.Add(strResp)
         Catch ex As Exception
             Throw New Exception("ZipViaFramework45: frmFramework45: CreateZipFile: Error: " & ex.Message, ex)
         End Try
@@ -118,11 +118,10 @@ Public Class frmFramework45
                 Throw New FileNotFoundException("ZipViaFramework45: frmFramework45: ExtractZipFile: Error: ", ZipFullFilename)
             End If
 
-            ' The list shows the folder path that ExtractZipToFolder returns, not the extracted
-            ' files.
-            Dim extractFolder As String = zipfile45.ExtractZipToFolder(ZipFullFilename, FolderPath)
+            ' The list shows the message that ExtractZipToFolder returns, not the extracted files.
+            Dim strResp As String = zipfile45.ExtractZipToFolder(ZipFullFilename, FolderPath)
             Me.ListBox1.Items.Clear()
-            Me.ListBox1.Items.Add(extractFolder)
+            Me.ListBox1.Items.Add(strResp)
         Catch ex As Exception
             Throw New Exception("ZipViaFramework45: frmFramework45: ExtractZipFile: Error: " & ex.Message, ex)
         End Try
