@@ -10,17 +10,14 @@ Public Class ZipfileClass
         Try
             Dim dirListFormat As String = "Name: {0}, Size: {1}, Original Size: {2}, Last Updated: {3}, FullName: {4}"
             Using myZipfile As IO.Compression.ZipArchive = IO.Compression.ZipFile.OpenRead(ZipFullFilename)
-                Dim entries As System.Collections.ObjectModel.ReadOnlyCollection(Of IO.Compression.ZipArchiveEntry) = myZipfile.Entries
-                Dim line As String
-                For Each onezipfileentry As System.IO.Compression.ZipArchiveEntry In entries
+                For Each onezipfileentry As System.IO.Compression.ZipArchiveEntry In myZipfile.Entries
                     ' Size is the compressed length and Original Size the uncompressed length.
-                    line = String.Format(dirListFormat,
+                    zipContentList.Add(String.Format(dirListFormat,
                                        onezipfileentry.Name,
                                        onezipfileentry.CompressedLength,
                                        onezipfileentry.Length,
                                        onezipfileentry.LastWriteTime,
-                                       onezipfileentry.FullName)
-                    zipContentList.Add(line)
+                                       onezipfileentry.FullName))
                 Next
             End Using
         Catch ex As Exception
